@@ -9,6 +9,19 @@ Public NotInheritable Class SplashScreen1
         Status("Please Wait - Retrieving Zip-Code Info...")
 
     End Sub
+    ''' <summary>
+    ''' Clips the splash screen to its rectangle with corners rounded by radius pixels.
+    ''' </summary>
+    Private Sub RoundMyCorners()
+        Dim diameter As Integer = radius * 2
+        Dim path As New Drawing2D.GraphicsPath
+        path.AddArc(0, 0, diameter, diameter, 180, 90)
+        path.AddArc(Width - diameter, 0, diameter, diameter, 270, 90)
+        path.AddArc(Width - diameter, Height - diameter, diameter, diameter, 0, 90)
+        path.AddArc(0, Height - diameter, diameter, diameter, 90, 90)
+        path.CloseFigure()
+        Region = New Region(path)
+    End Sub
     Private Sub UpdateStatusText(ByVal text As String)
         lblLoading.Text = text
     End Sub

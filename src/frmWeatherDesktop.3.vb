@@ -10,20 +10,6 @@ Imports Microsoft.WindowsAPICodePack.Taskbar
 Partial Public Class frmWeatherDesktop
     Inherits System.Windows.Forms.Form
 
-    Const C2 As Double = 0.185212
-    Const C4 As Double = 0.100254
-    Const C7 As Double = 0.000345372
-    Const C8 As Double = 0.000814971
-    Const C9 As Double = 0.0000102102
-    Const C10 As Double = 0.000038646
-    Const C11 As Double = 0.0000291583
-    Const C12 As Double = 0.00000142721
-    Const C13 As Double = 0.000000197483
-    Const C14 As Double = 0.0000000218429
-    Const C15 As Double = 0.000000000843296
-    Const C16 As Double = 0.0000000000481975
-
-
     Private Function RetrieveHeatIndex(ByVal h As Long) As String
         ' The forecast is requested in Fahrenheit to match the 80 and 50 degree thresholds below.
         ' Its wind values are read only when the heat-index test fails.

@@ -314,6 +314,12 @@ Partial Public Class frmWeatherDesktop
         End If
     End Sub
     ''' <summary>
+    ''' Opens a link clicked in the About page's credits with the system's default program.
+    ''' </summary>
+    Private Sub RichTextBox1_LinkClicked(ByVal sender As Object, ByVal e As LinkClickedEventArgs)
+        Process.Start(e.LinkText)
+    End Sub
+    ''' <summary>
     ''' Each line must hold at least two comma-separated fields: field 0 is the ZIP and field 1 the
     ''' location ID. Any further fields are ignored. Both are added for the same line, so an index
     ''' in cmbZip matches the same index in cmbWoeID.

@@ -9,6 +9,53 @@ Imports System.Text
 Partial Public Class frmWeatherDesktop
     Inherits System.Windows.Forms.Form
 
+    Private Sub CreateTempGauge()
+        Dim BgFrame As HorizontalFrame
+        BgFrame = New HorizontalFrame(New Rectangle(1, 1, 802, 50))
+        BUI1.Frame.Add(BgFrame)
+        BgFrame.BackRenderer.CenterColor = Color.Lime
+        BgFrame.BackRenderer.EndColor = Color.Black
+        ' Infrastructures Initialization Code
+        Dim bgScale As HorizontalScaleBar
+        bgScale = New HorizontalScaleBar(BgFrame)
+        bgScale.StartValue = -40
+        bgScale.EndValue = 120
+        ' 17 major ticks over -40–120 °F give steps of 10, matching the labels "-40" through "120" below.
+        bgScale.MajorTickNumber = 17
+        bgScale.MinorTicknumber = 1
+
+        With bgScale
+            .CustomLabel = New String() {"-40", "-30", "-20", "-10", "0", "10", "20", "30", "40", "50", "60", "70", "80", "90", "100", "110", _
+                                         "120"}
+
+            .TickMajor.Width = 2
+            .TickMajor.Height = 12
+            .TickMajor.FillColor = Color.LimeGreen
+            .TickMajor.Type = TickBase.TickType.Both
+            .TickMinor.Width = 2
+            .TickMinor.Height = 8
+            .TickMinor.FillColor = Color.Lime
+            .TickMinor.TickPosition = TickBase.Position.Outside
+            .TickMinor.Type = TickBase.TickType.MinorDivisions
+            .FillColor = Color.ForestGreen
+            .TickLabel.FontColor = Color.White
+            .TickLabel.LabelFont = New Font("Elephant", 8, FontStyle.Regular)
+
+        End With
+
+
+        Dim Pt As HorizontalPointer
+        Pt = New HorizontalPointer(BgFrame)
+        bgScale.Pointer.Add(Pt)
+
+        bgScale.Pointer(0).BasePointer.PointerShapeType = Pointerbase.PointerType.Inverted_Triangle
+        bgScale.Pointer(0).BasePointer.FillColor = Color.Lime
+        bgScale.Pointer(0).BasePointer.Length = 12
+
+        BgFrame.ScaleCollection.Add(bgScale)
+
+    End Sub
+
     Private Sub CreateWindDirectionGauge()
         Dim BgFrame As HorizontalFrame
         BgFrame = New HorizontalFrame(New Rectangle(1, 1, 802, 50))
@@ -150,6 +197,17 @@ Partial Public Class frmWeatherDesktop
             MessageBox.Show("Sorry...Try again later!", "Info to the Rescue!")
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' LabelDay1 to LabelDay5 show the dates of today and the four days after it.
+    ''' </summary>
+    Private Sub GetFiveDates()
+        LabelDay1.Text = FormatDateTime(Now.Date, DateFormat.ShortDate)
+        LabelDay2.Text = FormatDateTime(DateAdd(DateInterval.Day, 1, Now.Date), DateFormat.ShortDate)
+        LabelDay3.Text = FormatDateTime(DateAdd(DateInterval.Day, 2, Now.Date), DateFormat.ShortDate)
+        LabelDay4.Text = FormatDateTime(DateAdd(DateInterval.Day, 3, Now.Date), DateFormat.ShortDate)
+        LabelDay5.Text = FormatDateTime(DateAdd(DateInterval.Day, 4, Now.Date), DateFormat.ShortDate)
     End Sub
 
     Private Sub GetFiveDayInfo()
