@@ -367,6 +367,18 @@ Partial Public Class frmWeatherDesktop
         End Try
     End Sub
     ''' <summary>
+    ''' Choosing a state loads its city list from States\<state>.txt beside the exe.
+    ''' </summary>
+    Private Sub cmbStates_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbStates.SelectedIndexChanged
+        OpenSelectedState(Application.StartupPath & "\States\" & cmbStates.Text & ".txt")
+    End Sub
+    ''' <summary>
+    ''' The zip and WoeID lists are index-aligned, so choosing a zip selects its WoeID.
+    ''' </summary>
+    Private Sub cmbZip_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbZip.SelectedIndexChanged
+        cmbWoeID.SelectedIndex = cmbZip.SelectedIndex
+    End Sub
+    ''' <summary>
     ''' Blanks every data label; the combo boxes are not touched.
     ''' </summary>
     Private Sub ClearTextFields()

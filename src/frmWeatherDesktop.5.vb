@@ -156,6 +156,44 @@ Partial Public Class frmWeatherDesktop
 
     End Sub
 
+    ''' <summary>
+    ''' Fills the local weather page for the zip in cmbZip, runs the three gauges to the new readings,
+    ''' then fills the 2-day and 5-day pages. A zip the feed doesn't know ends in a message.
+    ''' </summary>
+    Private Sub btnGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGo.Click
+        Try
+            Dim Forecast As pWeatherForecast = New pWeatherForecast(cmbZip.Text)
+            With Forecast.rss.channel
+                lblLocation.Text = .location.city & ", " & .location.region
+                AT = .item.condition.temp
+                RH = .atmosphere.humidity
+                lblCondition.Text = GetCondition(.item.condition.text)
+                lblHeatIndexWindChill.Text = RetrieveHeatIndex(HI)
+                lblVisibility.Text = .atmosphere.visibility & " mi"
+                lblHumidity.Text = RH & " %"
+                lblDewPoint.Text = GetDewPoint(RH) & "°"
+                lblPressure.Text = .atmosphere.pressure & " in"
+                lblHigh.Text = .item.forecast.high & "°"
+                lblLow.Text = .item.forecast.low & "°"
+                lblSunrise.Text = .astronomy.sunrise
+                lblSunset.Text = .astronomy.sunset
+                lblTodaysDate.Text = .item.condition.date
+                lblLatitude.Text = .item.lat
+                lblLongitude.Text = .item.long
+                newTemp = AT
+                newWindD = .wind.direction
+                newWindS = .wind.speed
+            End With
+            TMPTimer.Start()
+            WDTimer.Start()
+            WVTimer.Start()
+            Get2DayForecast()
+            GetFiveDayInfo()
+        Catch ex As Exception
+            MessageBox.Show("Weather is not available for Zip Code " & cmbZip.Text & "..." & vbCrLf & "Please choose another one!", "Info to the Rescue")
+        End Try
+    End Sub
+
     Private Sub Get2DayForecast()
         Try
             lblDate1.Text = FormatDateTime(Now.Date, DateFormat.ShortDate).ToString
