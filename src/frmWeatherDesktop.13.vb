@@ -87,6 +87,35 @@ Partial Public Class frmWeatherDesktop
             End If
         End If
     End Sub
+    ''' <summary>
+    ''' Slides all the panels together, an eighth of a page a tick, until panels(currentIndex) stands
+    ''' at x = 0.
+    ''' </summary>
+    Private Sub animationTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles animationTimer.Tick
+        Dim offset As Integer = panels(currentIndex).Left
+        If offset <> 0 Then
+            Dim slide As Integer = Math.Sign(offset) * Math.Min(Math.Abs(offset), 102)
+            For Each p In panels
+                p.Left -= slide
+            Next
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Next and Back move one page within 0 to panels.Count - 1; at the ends they do nothing.
+    ''' </summary>
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+        If currentIndex < panels.Count - 1 Then currentIndex += 1
+    End Sub
+
+    Private Sub btnPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrevious.Click
+        If currentIndex > 0 Then currentIndex -= 1
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Close()
+    End Sub
+
     Private Sub tooltipTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tooltipTimer.Tick
         butnNextTlTp()
         butnPrevTlTp()

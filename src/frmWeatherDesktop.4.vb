@@ -263,6 +263,12 @@ Partial Public Class frmWeatherDesktop
         OpentextFile(file)
         ' Labels start blank until weather data is loaded.
         ClearTextFields()
+        ' The About page shows the assembly info of the build.
+        LabelProductName.Text = My.Application.Info.ProductName
+        LabelVersion.Text = "Version " & My.Application.Info.Version.ToString
+        LabelCopyright.Text = My.Application.Info.Copyright
+        LabelCompanyName.Text = My.Application.Info.CompanyName
+        TextBoxDescription.Text = My.Application.Info.Description
         ' Any exception in this block, from the cursor load through the gauges, shows the message
         ' and exits the application from inside Load. The handlers and taskbar buttons below are
         ' then never set up.
