@@ -89,9 +89,11 @@ Partial Public Class frmWeatherDesktop
     End Sub
     ''' <summary>
     ''' Slides all the panels together, an eighth of a page a tick, until panels(currentIndex) stands
-    ''' at x = 0.
+    ''' at x = 0. That panel is kept in front, so a neighbour that font scaling has made wider than
+    ''' the 816 pixel step does not cover it.
     ''' </summary>
     Private Sub animationTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles animationTimer.Tick
+        panels(currentIndex).BringToFront()
         Dim offset As Integer = panels(currentIndex).Left
         If offset <> 0 Then
             Dim slide As Integer = Math.Sign(offset) * Math.Min(Math.Abs(offset), 102)

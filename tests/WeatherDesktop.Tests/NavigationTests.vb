@@ -22,6 +22,7 @@ Public Class NavigationTests
         Using form = ShowForm()
             Press(form.btnNext, 5, form.pnlAbout)
             Assert.Equal({-3264, -2448, -1632, -816, 0}, Positions(form))
+            Assert.Equal(0, form.Controls.GetChildIndex(form.pnlAbout))
         End Using
     End Sub
 
