@@ -162,13 +162,15 @@ Namespace NextUI.Component
 
         Friend Sub Paint(ByVal g As Graphics, ByVal bounds As Rectangle)
             Dim top = bounds.Top + bounds.Height \ 4
+            Dim left = XOf(StartValue, bounds)
+            Dim width = XOf(EndValue, bounds) - left
             Using bar As New SolidBrush(FillColor)
-                g.FillRectangle(bar, XOf(StartValue, bounds), top, XOf(EndValue, bounds) - XOf(StartValue, bounds), 3)
+                g.FillRectangle(bar, left, top, width, 3)
             End Using
             Dim steps = Math.Max(1, MajorTickNumber - 1)
             Using major As New SolidBrush(TickMajor.FillColor), minor As New SolidBrush(TickMinor.FillColor), text As New SolidBrush(TickLabel.FontColor)
                 For i = 0 To steps
-                    Dim x = XOf(StartValue + i * (EndValue - StartValue) / steps, bounds)
+                    Dim x = left + i * width / steps
                     g.FillRectangle(major, x - TickMajor.Width / 2.0F, top, TickMajor.Width, TickMajor.Height)
                     If CustomLabel IsNot Nothing AndAlso i < CustomLabel.Length Then
                         Dim size = g.MeasureString(CustomLabel(i), TickLabel.LabelFont)
@@ -176,7 +178,7 @@ Namespace NextUI.Component
                     End If
                     If i < steps Then
                         For j = 1 To MinorTicknumber
-                            Dim mx = x + j * (XOf(EndValue, bounds) - XOf(StartValue, bounds)) / steps / (MinorTicknumber + 1)
+                            Dim mx = x + j * width / steps / (MinorTicknumber + 1)
                             g.FillRectangle(minor, mx - TickMinor.Width / 2.0F, top, TickMinor.Width, TickMinor.Height)
                         Next
                     End If
