@@ -323,7 +323,11 @@ Partial Public Class frmWeatherDesktop
     ''' Opens a link clicked in the About page's credits with the system's default program.
     ''' </summary>
     Private Sub RichTextBox1_LinkClicked(ByVal sender As Object, ByVal e As LinkClickedEventArgs)
-        Process.Start(e.LinkText)
+        Try
+            Process.Start(e.LinkText)
+        Catch ex As Exception
+            MessageBox.Show("The link " & e.LinkText & " could not be opened..." & vbCrLf & "Please try again later!", "Info to the Rescue")
+        End Try
     End Sub
     ''' <summary>
     ''' Each line must hold at least two comma-separated fields: field 0 is the ZIP and field 1 the
