@@ -331,25 +331,28 @@ Partial Public Class frmWeatherDesktop
     End Sub
     ''' <summary>
     ''' Each line must hold at least two comma-separated fields: field 0 is the ZIP and field 1 the
-    ''' location ID. Any further fields are ignored. Both are added for the same line, so an index
-    ''' in cmbZip matches the same index in cmbWoeID.
+    ''' location ID. Any further fields are ignored, and a line with fewer, such as a blank one, is
+    ''' skipped. Both are added for the same line, so an index in cmbZip matches the same index in
+    ''' cmbWoeID.
     ''' </summary>
     Private Sub OpentextFile(ByVal fname As String)
         Try
-            Dim fs As New IO.FileStream(fname, IO.FileMode.Open, IO.FileAccess.Read)
-            Dim sr As New IO.StreamReader(fs)
-            Dim txtRead As String
-            Dim lineRead() As String
-            txtRead = sr.ReadLine
-            While Not txtRead Is Nothing
-                lineRead = Split(txtRead, ",")
-
-                cmbZip.Items.Add(lineRead(0))
-                cmbZip.AutoCompleteCustomSource.Add(lineRead(0))
-                cmbWoeID.Items.Add(lineRead(1))
+            Using fs As New IO.FileStream(fname, IO.FileMode.Open, IO.FileAccess.Read)
+                Dim sr As New IO.StreamReader(fs)
+                Dim txtRead As String
+                Dim lineRead() As String
                 txtRead = sr.ReadLine
-            End While
-            fs.Close()
+                While Not txtRead Is Nothing
+                    lineRead = Split(txtRead, ",")
+
+                    If UBound(lineRead) > 0 Then
+                        cmbZip.Items.Add(lineRead(0))
+                        cmbZip.AutoCompleteCustomSource.Add(lineRead(0))
+                        cmbWoeID.Items.Add(lineRead(1))
+                    End If
+                    txtRead = sr.ReadLine
+                End While
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
