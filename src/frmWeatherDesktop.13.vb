@@ -59,11 +59,13 @@ Partial Public Class frmWeatherDesktop
                 WDTimer.Enabled = False
             End If
         End If
-        ' For a target of 0 or 360, the first tick still moves one step. Then the stored value
-        ' jumps to the target and only the label is rewritten, not the gauge pointer.
+        ' For a target of 0 or 360, the first tick still moves one step. Then the reading jumps to
+        ' the target, pointer and label, and the timer stops.
         If (newWindD = 0 Or newWindD = 360) Then
             oldWindD = newWindD
+            DirectCast(BUI2.Frame(0), HorizontalFrame).ScaleCollection(0).Pointer(0).Value = oldWindD
             lblWindDirection.Text = "Wind Direction " & oldWindD.ToString & "°"
+            WDTimer.Enabled = False
         End If
     End Sub
 

@@ -298,11 +298,8 @@ Partial Public Class frmWeatherDesktop
         ElseIf Trim(lblCon3.Text) = "Heavy Snow" Then
             pbDay3.ImageLocation = "http://l.yimg.com/a/i/us/nws/weather/gr/41d.png"
 
-        ElseIf Trim(lblCon3.Text) = "Scattered" & vbCrLf & "Snow Showers" Then
-            ' Only a label that already holds this two-line text matches, because the inner vbCrLf
-            ' survives Trim. This branch joins the text back onto one line, the reverse of the
-            ' other rewrites.
-            lblCon3.Text = "Scattered Snow Showers"
+        ElseIf Trim(lblCon3.Text) = "Scattered Snow Showers" Then
+            lblCon3.Text = "Scattered" & vbCrLf & "Snow Showers"
             pbDay3.ImageLocation = "http://l.yimg.com/a/i/us/nws/weather/gr/42d.png"
 
         ElseIf Trim(lblCon3.Text) = "Thundershowers" Then

@@ -31,7 +31,7 @@ Public Module Program
         New Place With {.Zip = "60601", .WoeID = "2379574", .City = "Chicago", .Region = "IL", .Latitude = "41.88", .Longitude = "-87.62",
             .Condition = "Snow Showers", .Code = 46, .Temperature = 28, .Humidity = 55, .Chill = 15, .Direction = 300, .Speed = 20,
             .Visibility = "6", .Pressure = "30.12", .Sunrise = "7:12 am", .Sunset = "4:21 pm",
-            .Days = {"Snow Showers,31,20", "Cloudy,27,18", "Windy,25,15", "Mostly Cloudy,30,22", "Sunny,33,24"}},
+            .Days = {"Snow Showers,31,20", "Cloudy,27,18", "Scattered Snow Showers,25,15", "Mostly Cloudy,30,22", "Sunny,33,24"}},
         New Place With {.Zip = "62701", .WoeID = "2497646", .City = "Springfield", .Region = "IL", .Latitude = "39.80", .Longitude = "-89.64",
             .Condition = "Fair", .Code = 34, .Temperature = 65, .Humidity = 50, .Chill = 65, .Direction = 0, .Speed = 0,
             .Visibility = "10", .Pressure = "30.05", .Sunrise = "7:08 am", .Sunset = "4:33 pm",

@@ -81,6 +81,12 @@ Public Class GetWeatherTests
             Assert.Equal(Icons & "38d.png", form.pbDay3.ImageLocation)
             Assert.Equal("Sunny", form.lblCon5.Text)
             Assert.Equal(Icons & "32d.png", form.pbDay5.ImageLocation)
+            ' Chicago's third day arrives on one line and is wrapped like the other days. Mono's
+            ' PictureBox takes no new address while one still loads, so wait as a user does.
+            Assert.True(PumpUntil(Function() form.lblTemperature.Text = "Temperature 92°"))
+            Assert.Empty(GetWeather(form, "60601"))
+            Assert.Equal("Scattered" & vbCrLf & "Snow Showers", form.lblCon3.Text)
+            Assert.Equal(Icons & "42d.png", form.pbDay3.ImageLocation)
         End Using
     End Sub
 
@@ -124,13 +130,16 @@ Public Class GetWeatherTests
     End Sub
 
     <Fact>
-    Sub WindDroppingToNothingIsCalm()
+    Sub WindDroppingToNothingIsCalmAndANorthWindStopsTheDirectionGauge()
         Using form = ShowForm()
             Assert.Empty(GetWeather(form, "60601"))
-            Assert.True(PumpUntil(Function() form.lblWindVelocity.Text = "Wind Velocity 20 mph"))
+            Assert.True(PumpUntil(Function() form.lblWindVelocity.Text = "Wind Velocity 20 mph" AndAlso
+                                      form.lblWindDirection.Text = "Wind Direction 300°"))
             Assert.Empty(GetWeather(form, "62701"))
-            Assert.True(PumpUntil(Function() form.lblWindVelocity.Text = "Wind Velocity is Calm."))
-            Assert.Equal(0.0F, Reading(form.BUI3))
+            Assert.True(PumpUntil(Function() form.lblWindVelocity.Text = "Wind Velocity is Calm." AndAlso
+                                      form.lblWindDirection.Text = "Wind Direction 0°"))
+            Assert.Equal({0.0F, 0.0F}, {Reading(form.BUI2), Reading(form.BUI3)})
+            Assert.False(form.WDTimer.Enabled)
         End Using
     End Sub
 
