@@ -10,8 +10,8 @@ Partial Public Class frmWeatherDesktop
     ''' rewrites the label with line breaks. The first matching branch wins. Text that matches no
     ''' branch leaves both the label and the image as they were.
     ''' </summary>
-    Private Sub RetrieveForecastCode()
-        Dim tempForecast As New pWeatherLib.pWeatherForecast(cmbZip.Text, 0)
+    Private Sub RetrieveForecast2()
+        Dim tempForecast As New pWeatherLib.pWeatherForecast(cmbZip.Text, pWeatherLib.pWeatherForecast.temperatureUnit.Fahrenheit)
         ' Each test compares the whole trimmed text. Leading and trailing spaces are ignored, but
         ' the inner wording and spacing must equal the key exactly. Once a branch has inserted
         ' line breaks, the text no longer equals any key. A second call on the same label then

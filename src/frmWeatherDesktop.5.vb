@@ -220,7 +220,7 @@ Partial Public Class frmWeatherDesktop
                 If intervals(0) <> Forecast.rss.channel.item.forecast.day Then
                     lblTomorrow.Text = intervals(0)
                     lblcc2.Text = intervals(1)
-                    RetrieveForecastCode()
+                    RetrieveForecast2()
                     lblHi2.Text = "High: " & intervals(2)
                     lblLo2.Text = "Low : " & intervals(3)
                 ElseIf intervals(0) = Forecast.rss.channel.item.forecast.day Then
