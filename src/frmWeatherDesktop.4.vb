@@ -16,8 +16,6 @@ Partial Public Class frmWeatherDesktop
     ''' strCondition is returned as passed in and the icon is left unchanged.
     ''' </summary>
     Private Function GetCondition(ByVal strCondition As String) As String
-        Dim iconPicLocation As String
-        iconPicLocation = Environment.GetFolderPath(Environment.SpecialFolder.MyPictures) & "\YahooWeatherPics\"
         Dim forecast As New pWeatherForecast(cmbZip.Text, temperatureUnit.Fahrenheit)
         ' Several codes share one display text: 11 and 12, 38 and 39, 41 and 43. Night codes (27,
         ' 29, 31, 33) load "n" icons, and the others load "d" icons.

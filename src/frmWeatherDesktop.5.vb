@@ -196,7 +196,7 @@ Partial Public Class frmWeatherDesktop
 
     Private Sub Get2DayForecast()
         Try
-            lblDate1.Text = FormatDateTime(Now.Date, DateFormat.ShortDate).ToString
+            lblDate1.Text = FormatDateTime(Now.Date, DateFormat.ShortDate)
             lblDate2.Text = FormatDateTime(DateAdd(DateInterval.Day, 1, Now.Date), DateFormat.GeneralDate)
             Dim strPattern As String = String.Empty
             Dim match As Match
@@ -257,7 +257,6 @@ Partial Public Class frmWeatherDesktop
             Dim message As String
             Dim byteArray() As Byte
             Dim Match As Match
-            Dim strerror As String
 
             Dim myTextbox As TextBox
             Dim strDay As String
@@ -285,7 +284,6 @@ Partial Public Class frmWeatherDesktop
 
             response = myRequest.GetResponse()
 
-            strerror = CType(response, HttpWebResponse).StatusDescription
             stream = response.GetResponseStream()
             Dim myReader As StreamReader = New StreamReader(stream)
             myTextbox = New TextBox
